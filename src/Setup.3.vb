@@ -1,0 +1,444 @@
+Imports System.Text.RegularExpressions
+Imports System.Data.SQLite
+Imports System.IO
+Imports System.IO.Ports
+Imports System.Globalization
+
+Partial Public Class Setup
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Parses a whole ADIF text and saves one log row per record that ends in &lt;EOR&gt;. Each
+    ''' field is read by its declared length, not by searching for the next tag. A parse error
+    ''' inside a record is logged through DebugLog and ends the import; records saved before it stay
+    ''' in the database.
+    ''' </summary>
+    Public Sub ProcessADIFString(ByVal fullAdifString As String)
+
+        Dim ADIFTag As String = ""
+        Dim ADIFDataSegment As String = ""
+
+        Dim tagLength As String = ""
+        Dim tagData As String
+
+        Dim PreviousTag As String = ""
+        Dim SaveEditedField As Boolean = False
+
+        Dim AdifString As String = ""
+        Dim NoOfQso As Integer = 0
+        Dim SinceEpoch As TimeSpan
+
+        Dim strTagData As String() = {}
+        Dim strTagParts As String() = {}
+
+        Dim tagValue As String = ""
+
+        Dim adifLength As Integer = 0
+
+        Dim endrecord As Integer = 0
+
+        Dim Record As String()
+        Dim OneRecord As String = ""
+
+        AdifString = ""
+
+
+        Dim CoLen = 0
+
+        Dim Iqs As Integer = 0
+
+        Dim PrevAdifData As String = ""
+
+        Dim QsoCount As Integer = 0
+        Dim CurrentQso As Integer = 1
+
+        Try
+
+            ' All CR/LF pairs are removed once, here, so every index below refers to the joined
+            ' text.
+            fullAdifString = Replace(fullAdifString, vbCrLf, "")
+
+            ' Search for "<" to start of data instead of looping through.
+
+            Dim Position As Integer = 0
+
+
+            ' These flags cover the whole file, not one record. If any record has TIME_OFF,
+            ' TIME_ON is left out of the timestamp of every record.
+            If InStr(1, fullAdifString, "TIME_OFF", CompareMethod.Text) > 0 Then TimeOffFound = True
+            If InStr(1, fullAdifString, "QSO_DATE_OFF", CompareMethod.Text) > 0 Then QSODateOffFound = True
+
+            ' Skips the header. The +5 is the length of "<EOH>". Without a header, Position stays
+            ' 0 and scanning starts at the top.
+            If fullAdifString.IndexOf("<EOH>", 0, StringComparison.InvariantCultureIgnoreCase) > 0 Then
+                Position = fullAdifString.IndexOf("<"c, fullAdifString.IndexOf("<EOH>", StringComparison.InvariantCultureIgnoreCase) + 5)
+            End If
+
+
+            endrecord = Position
+
+
+            Dim InRec As Integer
+            Dim GetOutRec As Integer
+            Dim InDataPos As Integer
+            Dim DataLenends As Integer
+            Dim OneRec As String
+
+
+            OneRec = fullAdifString
+
+            ' Counts only the spans that run from a <CALL tag to <EOR>. The count is used just to
+            ' size the progress bar.
+            Dim ro As MatchCollection = Regex.Matches(OneRec, "(?=<CALL).+?(<EOR>)", (RegexOptions.IgnoreCase))
+            QsoCount = ro.Count
+            ProgressBar1.Minimum = 0
+            ' CurrentQso starts at 1 and rises once per <EOR>, so the +2 keeps Value within range.
+            ' For example, 10 records give a Maximum of 12, and Value reaches 11.
+            ProgressBar1.Maximum = QsoCount + 2
+            ProgressBar1.Value = 1
+
+
+            Do
+
+                Position = fullAdifString.IndexOf("<", Position, StringComparison.InvariantCultureIgnoreCase)
+
+                If Position = -1 Then Exit Do
+
+                endrecord = fullAdifString.IndexOf("<EOR>", Position, StringComparison.InvariantCultureIgnoreCase)
+
+                If endrecord = -1 Then Exit Do
+
+                ' Moves past "<EOR>" so the next record's search begins after it.
+                endrecord = endrecord + 5
+
+                InRec = Position
+
+                ' Walks the tags of one record until its <EOR>.
+                Do
+
+                    GetOutRec = fullAdifString.IndexOf("<"c, InRec)
+
+                    InRec = fullAdifString.IndexOf(">"c, GetOutRec)
+
+                    Dim ADIFAttrib As String = fullAdifString.Substring(GetOutRec + 1, InRec - GetOutRec - 1)
+
+                    ' Moves on to the next tag without reading a value.
+                    If ADIFAttrib.Equals("eoh", StringComparison.InvariantCultureIgnoreCase) Then
+                        Continue Do
+                    ElseIf ADIFAttrib.Equals("eor", StringComparison.InvariantCultureIgnoreCase) Then
+                        CurrentQso = CurrentQso + 1
+                        ProgressBar1.Value = CurrentQso
+                        ProgressBar1.PerformStep()
+
+                        Application.DoEvents()
+
+                        Exit Do
+                    End If
+                    ' A tag has the form NAME:LENGTH, optionally followed by :TYPE, and the type
+                    ' is ignored. A tag with no colon throws here, which the outer handler logs.
+                    Dim ADIfParts As String() = ADIFAttrib.Split(CChar(":"))
+                    Dim AdifTagName As String = ADIfParts(0).ToUpperInvariant()
+                    Dim AdifTagWidth As String = ADIfParts(1)
+
+                    InDataPos = InRec + 1
+                    ' For <CALL:5>K1ABC the value starts just after ">" and ends 5 characters
+                    ' later.
+                    DataLenends = InDataPos + Integer.Parse(AdifTagWidth, System.Globalization.NumberFormatInfo.InvariantInfo)
+
+                    Dim AdifTagData As String = fullAdifString.Substring(InDataPos, DataLenends - InDataPos)
+
+                    Try
+                        PrevAdifData = AddADIFtoLog(AdifTagName, AdifTagData)
+                    Catch ex As Exception
+                        MsgBox("Error in ADIF file. ADIF element " & AdifTagName & " , Value: " & AdifTagData & ". Nothing has been written to the database. Please correct the error And import again.", MsgBoxStyle.Critical, "Import Error!")
+                        Exit Sub
+                    End Try
+
+                    If PrevAdifData = "***ERROR***" Then
+                        MsgBox("Import failed for unknow reason. Please try the Import again.", MsgBoxStyle.OkOnly, "Import Failed")
+                        Exit Sub
+                    End If
+
+                    ' Scanning resumes after the value, so a "<" inside a value is never taken for
+                    ' a tag.
+                    InRec = DataLenends
+
+                Loop
+
+                Position = endrecord
+
+                ' Saves the record and clears its fields before the next record is read.
+                LogADIFQso()
+
+            Loop
+
+
+            UpdateLogDataBiding(Nothing)
+
+        Catch er As Exception
+            DebugLog("ProcessADIFString - Error", er.Message & " - " & er.StackTrace)
+            Exit Sub
+        End Try
+
+    End Sub
+
+    Private g As Integer
+    Private h As DateTime
+
+    ''' <summary>
+    ''' Stores one field value in column 1 of the row given by its tag, and folds date and time tags
+    ''' into TimeStamp. Unknown tags are ignored. Returns the tag name, or Nothing when parsing
+    ''' fails here; such failures are logged and the import goes on.
+    ''' </summary>
+    Public Function AddADIFtoLog(ByVal ADIFTag As String, ByVal ADIFData As String) As String
+
+        Dim ADIFDataSegment As String = ""
+        Dim DecDataSegments As String = ""
+        Dim Byt1 As Byte
+        Dim Byt2 As Byte
+        Dim Byt3 As Byte
+        Dim Byt4 As Byte
+        Dim Antennae = 0
+        Dim CmdLen As Integer = 0
+        Dim CmdCode As Integer
+        Dim CanTRX As Integer = 0
+        Dim NoOfRows As Integer = 0
+        Dim HasSpots As Integer = 0
+        Dim NoOfQSO As Integer = 0
+        Dim CurrentNoOfQso As Integer = 0
+        Dim BasFrq As New Long
+        Dim ModeFrq As New Long
+        Dim Frequency As New Long
+        Dim Band As String = ""
+        Dim Iq As Integer = 0
+        Dim TimeString As String = ""
+        Dim tempTimeOff As TimeSpan
+        Dim tempTimeOn As TimeSpan
+        Dim TenMinuteIncrement As Integer = 0
+        Dim ADIFDataIn As String
+        Dim TimeinMins As Double = 0.0
+        Dim SqlString As String = ""
+        Dim PreviousTag As String
+
+
+        Try
+            ADIFDataIn = Replace(ADIFData, vbCrLf, "")
+
+            Select Case UCase(ADIFTag)
+                Case "CALL"
+                    QsoData(0, 1) = ADIFDataIn
+
+                Case "NAME"
+                    QsoData(1, 1) = ADIFDataIn
+
+                Case "CQZ"
+                    QsoData(2, 1) = ADIFDataIn
+
+                Case "ITUZ"
+                    QsoData(3, 1) = ADIFDataIn
+
+                Case "RST_SENT"
+                    QsoData(4, 1) = ADIFDataIn
+
+                Case "RST_RCVD"
+                    QsoData(5, 1) = ADIFDataIn
+
+                Case "MODE"
+                    QsoData(6, 1) = ADIFDataIn
+
+                Case "SUBMODE"
+                    QsoData(7, 1) = ADIFDataIn
+
+                Case "FREQ"
+                    QsoData(8, 1) = ADIFDataIn
+
+                Case "BAND"
+                    QsoData(9, 1) = ADIFDataIn
+
+                Case "GRIDSQUARE"
+                    QsoData(10, 1) = ADIFDataIn
+
+                Case "COMMENT"
+                    QsoData(11, 1) = ADIFDataIn
+
+                Case "MY_GRIDSQUARE"
+                    QsoData(12, 1) = ADIFDataIn
+
+                Case "STATION_CALLSIGN"
+                    QsoData(13, 1) = ADIFDataIn
+
+                ' Shares row 13 with STATION_CALLSIGN, so whichever of the two comes last in the
+                ' record wins.
+                Case "OPERATOR"
+                    QsoData(13, 1) = ADIFDataIn
+
+                Case "TIME_ON"
+                    QsoData(14, 1) = ADIFDataIn
+                    ' The value is still stored, but the timestamp is built from TIME_OFF.
+                    If TimeOffFound = True Then Exit Function
+
+                    ' Only 4-digit (HHMM) and 6-digit (HHMMSS) times add anything. For example,
+                    ' "1430" adds 14:30:00 and "143015" adds 14:30:15.
+                    If Len(ADIFDataIn) = 4 Then tempTimeOn = New TimeSpan(Integer.Parse(ADIFDataIn.Substring(0, 2), System.Globalization.NumberFormatInfo.InvariantInfo), Integer.Parse(ADIFDataIn.Substring(2, 2), System.Globalization.NumberFormatInfo.InvariantInfo), 0)
+                    If Len(ADIFDataIn) = 6 Then tempTimeOn = New TimeSpan(Integer.Parse(ADIFDataIn.Substring(0, 2), System.Globalization.NumberFormatInfo.InvariantInfo), Integer.Parse(ADIFDataIn.Substring(2, 2)), Integer.Parse(ADIFDataIn.Substring(4, 2)))
+
+                    ' TimeStamp is zero after the previous record, and the date cases add its
+                    ' ticks back on top of the date. Because of this, date and time tags may come
+                    ' in either order.
+                    TimeStamp = TimeStamp.Add(tempTimeOn)
+
+                    g = 0
+                    h = TimeStamp
+
+                Case "QSO_DATE_OFF"
+                    QsoData(15, 1) = ADIFDataIn
+                    TimeStamp = New DateTime(Integer.Parse(ADIFDataIn.Substring(0, 4), System.Globalization.NumberFormatInfo.InvariantInfo), Integer.Parse(ADIFDataIn.Substring(4, 2), System.Globalization.NumberFormatInfo.InvariantInfo), Integer.Parse(ADIFDataIn.Substring(6, 2), System.Globalization.NumberFormatInfo.InvariantInfo)).AddTicks(TimeStamp.Ticks)
+                Case "QSO_DATE"
+                    QsoData(29, 1) = ADIFDataIn
+
+                    ' The flag covers the whole file, so in a record without QSO_DATE_OFF no date
+                    ' goes into TimeStamp.
+                    If QSODateOffFound = True Then Exit Function
+
+                    TimeStamp = New DateTime(Integer.Parse(ADIFDataIn.Substring(0, 4), System.Globalization.NumberFormatInfo.InvariantInfo), Integer.Parse(ADIFDataIn.Substring(4, 2), System.Globalization.NumberFormatInfo.InvariantInfo), Integer.Parse(ADIFDataIn.Substring(6, 2), System.Globalization.NumberFormatInfo.InvariantInfo)).AddTicks(TimeStamp.Ticks)
+
+
+                Case "TIME_OFF"
+                    QsoData(16, 1) = ADIFDataIn
+
+                    If Len(ADIFDataIn) = 4 Then tempTimeOff = New TimeSpan(Integer.Parse(ADIFDataIn.Substring(0, 2), System.Globalization.NumberFormatInfo.InvariantInfo), Integer.Parse(ADIFDataIn.Substring(2, 2), System.Globalization.NumberFormatInfo.InvariantInfo), 0)
+                    If Len(ADIFDataIn) = 6 Then tempTimeOff = New TimeSpan(Integer.Parse(ADIFDataIn.Substring(0, 2), System.Globalization.NumberFormatInfo.InvariantInfo), Integer.Parse(ADIFDataIn.Substring(2, 2)), Integer.Parse(ADIFDataIn.Substring(4, 2)))
+                    TimeStamp = TimeStamp.Add(tempTimeOff)
+
+                    g = 0
+                    h = TimeStamp
+                Case "STATE"
+                    QsoData(17, 1) = ADIFDataIn
+                Case "IOTA"
+                    QsoData(18, 1) = ADIFDataIn
+                Case "QTH"
+                    QsoData(19, 1) = ADIFDataIn
+                Case "STX"
+                    QsoData(20, 1) = ADIFDataIn
+                Case "SRX"
+                    QsoData(21, 1) = ADIFDataIn
+
+                    'My Station data
+                Case "MY_NAME"
+                    QsoData(22, 1) = ADIFDataIn
+                Case "MY_CQ_ZONE"
+                    QsoData(23, 1) = ADIFDataIn
+                Case "MY_IOTA"
+                    QsoData(24, 1) = ADIFDataIn
+                Case "MY_STATE"
+                    QsoData(25, 1) = ADIFDataIn
+                Case "MY_COUNTY"
+                    QsoData(26, 1) = ADIFDataIn
+                Case "MY_ITU_ZONE"
+                    QsoData(27, 1) = ADIFDataIn
+                Case "SRX_STRING"
+                    QsoData(28, 1) = ADIFDataIn
+                Case "ANDRESS"
+                    QsoData(30, 1) = ADIFDataIn
+                Case "DXCC"
+                    QsoData(31, 1) = ADIFDataIn
+                Case "ARRL_SECT"
+                    QsoData(32, 1) = ADIFDataIn
+                Case "TEN_TEN"
+                    QsoData(33, 1) = ADIFDataIn
+                Case "AGE"
+                    QsoData(34, 1) = ADIFDataIn
+                Case "TX_PWR"
+                    QsoData(35, 1) = ADIFDataIn
+                Case "CNTY"
+                    QsoData(36, 1) = ADIFDataIn
+                Case "CONT"
+                    QsoData(38, 1) = ADIFDataIn
+                Case "CONTEST_ID"
+                    QsoData(39, 1) = ADIFDataIn
+                Case "NOTES"
+                    QsoData(40, 1) = ADIFDataIn
+                Case "PFX"
+                    QsoData(42, 1) = ADIFDataIn
+                Case "PROPMODE"
+                    QsoData(43, 1) = ADIFDataIn
+                Case "QSLMSG"
+                    QsoData(44, 1) = ADIFDataIn
+                Case "QSLRDATE"
+                    QsoData(45, 1) = ADIFDataIn
+                Case "QSLSDATE"
+                    QsoData(46, 1) = ADIFDataIn
+                Case "QSL_RCVD"
+                    QsoData(47, 1) = ADIFDataIn
+                Case "QSL_SENT"
+                    QsoData(48, 1) = ADIFDataIn
+                Case "QSL_VIA"
+                    QsoData(49, 1) = ADIFDataIn
+                Case "RX_PWR"
+                    QsoData(50, 1) = ADIFDataIn
+                Case "SAT_MODE"
+                    QsoData(51, 1) = ADIFDataIn
+                Case "SAT_NAME"
+                    QsoData(52, 1) = ADIFDataIn
+                Case "VE_PROV"
+                    QsoData(53, 1) = ADIFDataIn
+                Case "MY_CITY"
+                    QsoData(54, 1) = ADIFDataIn
+                Case Else
+
+            End Select
+
+            PreviousTag = ADIFTag
+
+        Catch ex As Exception
+            DebugLog("AddADIFtoLog - Error", ex.Message & " - " & ex.StackTrace)
+            Exit Function
+        End Try
+
+
+        Return PreviousTag
+    End Function
+    Sub LogADIFQso()
+
+        ' The connection is opened for each record and closed again in Finally.
+        If connection.State = ConnectionState.Closed Then connection.Open()
+
+
+        Try
+            dbCommand = "INSERT"
+
+            SqlString = "INSERT INTO QSOLog(TS, Callsign, Freq, Band, Mode, Name, GridSquare, State, Iota, CQZone, ITUZone, QTH, TimeOn, QsoDate, TimeOff, QsoDateOff, SentNr, RcvNr, MyName, MyGrid, MyCQZ, MyIota, MyState, MyCnty, MyQTH, MyITU, MyCall, RSTSent, RSTRcvd, Notes, DXCC_ID, County, WPXPrefix, Continent, SRXString, Section, ID) VALUES (@TS, @Callsign, @Freq, @Band, @Mode, @Name, @GridSquare, @State, @Iota, @CQZone, @ITUZone, @QTH, @TimeOn, @QsoDate, @TimeOff, @QsoDateOff, @SentNr, @RcvNr, @MyName, @MyGrid, @MyCQZ, @MyIota, @MyState, @MyCnty, @MyQTH, @MyITU, @MyCall, @RSTSent, @RSTRcvd, @Notes, @DXCC_ID, @County, @WPXPrefix, @Continent, @SRXString, @Section, @ID)"
+
+            AddLogCmdParameters()
+
+            Dim RecordCount As Integer = command.ExecuteNonQuery()
+
+            If RecordCount = -1 Then
+                MessageBox.Show("Data was not saved!",
+                                " Fail to save data.",
+                                MessageBoxButtons.OK,
+                                MessageBoxIcon.Error)
+            Else
+
+
+
+            End If
+
+
+            ' Clears every field and resets TimeStamp to zero ticks, so nothing from this record
+            ' carries into the next one. This reset is skipped when the insert throws.
+            Array.Clear(QsoData, 0, QsoData.Length)
+            TimeStamp = Nothing
+
+        Catch ex As Exception
+            DebugLog("LogADIFQso - Error", ex.Message & " - " & ex.StackTrace)
+            Exit Sub
+        Finally
+            dbCommand = ""
+            connection.Close()
+        End Try
+
+    End Sub
+
+
+End Class
