@@ -22,6 +22,10 @@ Module DbModule
 
     Public Sub InitializeDb()
         connection.Open()
+        ' DigitalExpress.sql beside the exe holds the schema and the DXCC entity list. It creates
+        ' only what is missing, so a first start makes a working database and later starts keep it.
+        command.CommandText = IO.File.ReadAllText(Application.StartupPath & "\DigitalExpress.sql")
+        command.ExecuteNonQuery()
     End Sub
 
     Public Sub CloseDb()
@@ -94,7 +98,6 @@ Module DbModule
             Dim tr As SQLiteTransaction = connection.BeginTransaction()
 
             'Read lines from file and decode
-            Using command
                 While Not EOF(fileNum)
                     tmpLine = LineInput(fileNum)
 
@@ -118,7 +121,6 @@ Module DbModule
                         End If
                     End If
                 End While
-            End Using
             tr.Commit()
             MsgBox("Reload of " + inpFilename + " complete. ")
         Catch ex As Exception
@@ -386,7 +388,7 @@ Module DbModule
                             If Left(Callst, Len(TempStr)) = TempStr And TempStr = TempStr2 Then ExactMatch = True
                             If ExactMatch Then
                                 dataReader = Nothing
-                                command.Dispose()
+                                command.Reset()
                                 Exit While
                             End If
                         End If
@@ -394,7 +396,7 @@ Module DbModule
                 End Using
                 If ExactMatch Then Exit For
                 dataReader = Nothing
-                command.Dispose()
+                command.Reset()
             Next
 
             'If Not match on regular prefixes try CTY exceptions table
@@ -424,13 +426,13 @@ Module DbModule
 
                             If ExactMatch Then
                                 dataReader = Nothing
-                                command.Dispose()
+                                command.Reset()
                                 Exit While
                             End If
                         End If
                     End While
                     dataReader = Nothing
-                    command.Dispose()
+                    command.Reset()
                 Next
             End If
             If String.IsNullOrEmpty(TempStr) Then
@@ -490,7 +492,7 @@ Module DbModule
 
             End Using
 
-            command.Dispose()
+            command.Reset()
             dataReader = Nothing
 
             ' This is a substring match: every DXCCID row whose name contains Country.Name
@@ -514,7 +516,7 @@ Module DbModule
                 End While
 
             End Using
-            command.Dispose()
+            command.Reset()
             dataReader = Nothing
             Form1.rtbDxInfo.Text = Country.CountryDescription()
 
@@ -583,17 +585,17 @@ Module DbModule
             tablerow = command.ExecuteReader()
             While tablerow.Read()
                 IsDuplicate = True
-                command.Dispose()
+                command.Reset()
                 tablerow = Nothing
                 Exit Function
             End While
 
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsDuplicate = False
 
         Catch ex As Exception
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsDuplicate = False
         End Try
@@ -616,17 +618,17 @@ Module DbModule
             tablerow = command.ExecuteReader()
             While tablerow.Read()
                 IsNewCountry = False
-                command.Dispose()
+                command.Reset()
                 tablerow = Nothing
                 Exit Function
             End While
 
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsNewCountry = True
 
         Catch ex As Exception
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsNewCountry = False
         End Try
@@ -647,16 +649,16 @@ Module DbModule
             tablerow = command.ExecuteReader()
             While tablerow.Read()
                 IsNewCountryBand = False
-                command.Dispose()
+                command.Reset()
                 tablerow = Nothing
                 Exit Function
             End While
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsNewCountryBand = True
 
         Catch ex As Exception
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsNewCountryBand = False
         End Try
@@ -680,16 +682,16 @@ Module DbModule
             tablerow = command.ExecuteReader()
             While tablerow.Read()
                 IsNewCountryBandMode = False
-                command.Dispose()
+                command.Reset()
                 tablerow = Nothing
                 Exit Function
             End While
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsNewCountryBandMode = True
 
         Catch ex As Exception
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsNewCountryBandMode = False
         End Try
@@ -710,16 +712,16 @@ Module DbModule
 
             While tablerow.Read()
                 IsNewCountryMode = False
-                command.Dispose()
+                command.Reset()
                 tablerow = Nothing
                 Exit Function
             End While
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsNewCountryMode = True
 
         Catch ex As Exception
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsNewCountryMode = False
         End Try
@@ -738,16 +740,16 @@ Module DbModule
             tablerow = command.ExecuteReader()
             While tablerow.Read()
                 IsNewBandMode = False
-                command.Dispose()
+                command.Reset()
                 tablerow = Nothing
                 Exit Function
             End While
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsNewBandMode = True
 
         Catch ex As Exception
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsNewBandMode = False
         End Try
@@ -765,16 +767,16 @@ Module DbModule
             tablerow = command.ExecuteReader()
             While tablerow.Read()
                 IsNewBand = False
-                command.Dispose()
+                command.Reset()
                 tablerow = Nothing
                 Exit Function
             End While
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsNewBand = True
 
         Catch ex As Exception
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsNewBand = False
         End Try
@@ -792,16 +794,16 @@ Module DbModule
             tablerow = command.ExecuteReader()
             While tablerow.Read()
                 IsNewMode = False
-                command.Dispose()
+                command.Reset()
                 tablerow = Nothing
                 Exit Function
             End While
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsNewMode = True
 
         Catch ex As Exception
-            command.Dispose()
+            command.Reset()
             tablerow = Nothing
             IsNewMode = False
         End Try

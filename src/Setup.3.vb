@@ -440,5 +440,81 @@ Partial Public Class Setup
 
     End Sub
 
+    ''' <summary>
+    ''' Sets the shared command to SqlString and binds its parameters from QsoData, row by tag as
+    ''' AddADIFtoLog stores them. Each record gets a new ID, kept in Id.
+    ''' </summary>
+    Sub AddLogCmdParameters()
+        Dim Mode As Object = If(String.IsNullOrEmpty(QsoData(7, 1)), QsoData(6, 1), QsoData(7, 1))
+        Dim Notes As Object = If(String.IsNullOrEmpty(QsoData(40, 1)), QsoData(11, 1), QsoData(40, 1))
+        Id = Guid.NewGuid()
+        command.CommandText = SqlString
+        command.Parameters.Clear()
+        For Each p As Object() In New Object()() {
+                New Object() {"@TS", uTS(TimeStamp)}, New Object() {"@Callsign", QsoData(0, 1)},
+                New Object() {"@Freq", QsoData(8, 1)}, New Object() {"@Band", QsoData(9, 1)},
+                New Object() {"@Mode", Mode}, New Object() {"@Name", QsoData(1, 1)},
+                New Object() {"@GridSquare", QsoData(10, 1)}, New Object() {"@State", QsoData(17, 1)},
+                New Object() {"@Iota", QsoData(18, 1)}, New Object() {"@CQZone", QsoData(2, 1)},
+                New Object() {"@ITUZone", QsoData(3, 1)}, New Object() {"@QTH", QsoData(19, 1)},
+                New Object() {"@TimeOn", QsoData(14, 1)}, New Object() {"@QsoDate", QsoData(29, 1)},
+                New Object() {"@TimeOff", QsoData(16, 1)}, New Object() {"@QsoDateOff", QsoData(15, 1)},
+                New Object() {"@SentNr", QsoData(20, 1)}, New Object() {"@RcvNr", QsoData(21, 1)},
+                New Object() {"@MyName", QsoData(22, 1)}, New Object() {"@MyGrid", QsoData(12, 1)},
+                New Object() {"@MyCQZ", QsoData(23, 1)}, New Object() {"@MyIota", QsoData(24, 1)},
+                New Object() {"@MyState", QsoData(25, 1)}, New Object() {"@MyCnty", QsoData(26, 1)},
+                New Object() {"@MyQTH", QsoData(54, 1)}, New Object() {"@MyITU", QsoData(27, 1)},
+                New Object() {"@MyCall", QsoData(13, 1)}, New Object() {"@RSTSent", QsoData(4, 1)},
+                New Object() {"@RSTRcvd", QsoData(5, 1)}, New Object() {"@Notes", Notes},
+                New Object() {"@DXCC_ID", QsoData(31, 1)}, New Object() {"@County", QsoData(36, 1)},
+                New Object() {"@WPXPrefix", QsoData(42, 1)}, New Object() {"@Continent", QsoData(38, 1)},
+                New Object() {"@SRXString", QsoData(28, 1)}, New Object() {"@Section", QsoData(32, 1)},
+                New Object() {"@ID", Id.ToString()}}
+            command.Parameters.AddWithValue(p(0), If(p(1), DBNull.Value))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Loads QSOLog into bindingSrc and binds DataGridView1 and the record fields of the Database
+    ''' tab to it, each field to its column; lblQsoTotal shows the count. CurrentID, when it is
+    ''' given, keeps that record current.
+    ''' </summary>
+    Public Sub UpdateLogDataBiding(ByVal CurrentID As Object)
+        If connection.State = ConnectionState.Closed Then connection.Open()
+        Dim table As New DataTable
+        Using adapter As New SQLiteDataAdapter("Select * from QSOLog order by TS", connection)
+            adapter.Fill(table)
+        End Using
+        If bindingSrc Is Nothing Then bindingSrc = New BindingSource
+        bindingSrc.DataSource = table
+        If DataGridView1.DataSource Is Nothing Then
+            DataGridView1.DataSource = bindingSrc
+            For Each field As KeyValuePair(Of TextBox, String) In RecordFields()
+                field.Key.DataBindings.Add("Text", bindingSrc, field.Value)
+            Next
+        End If
+        If CurrentID IsNot Nothing AndAlso bindingSrc.Find("ID", CurrentID) >= 0 Then bindingSrc.Position = bindingSrc.Find("ID", CurrentID)
+        lblQsoTotal.Text = "QSO Total: " & table.Rows.Count
+    End Sub
+
+    ''' <summary>
+    ''' The record fields of the Database tab with the QSOLog column each one shows.
+    ''' </summary>
+    Private Function RecordFields() As Dictionary(Of TextBox, String)
+        Return New Dictionary(Of TextBox, String) From {
+            {txtTS, "TS"}, {txtCallsign, "Callsign"}, {txtFreq, "Freq"}, {txtBand, "Band"}, {txtMode, "Mode"},
+            {txtName, "Name"}, {txtGridSquare, "GridSquare"}, {txtState, "State"}, {txtIota, "Iota"},
+            {txtCQZone, "CQZone"}, {txtITUZone, "ITUZone"}, {txtQTH, "QTH"}, {txtTimeOn, "TimeOn"},
+            {txtQsoDate, "QsoDate"}, {txtTimeOff, "TimeOff"}, {txtQsoDateOff, "QsoDateOff"},
+            {txtSentNr, "SentNr"}, {txtRcvNr, "RcvNr"}, {txtMiscExch, "MiscExch"},
+            {txtMiscExchLoggingString, "MiscExchLoggingString"}, {txtRSTSent, "RSTSent"},
+            {txtRSTRcvd, "RSTRcvd"}, {txtCountryPrefix, "CountryPrefix"}, {txtNotes, "Notes"},
+            {txtMyCallsign, "MyCall"}, {txtMyITUZone, "MyITU"}, {txtMyQTHtext, "MyQTH"},
+            {txtMyCntyText, "MyCnty"}, {txtMyStateText, "MyState"}, {txtMyIotaText, "MyIota"},
+            {txtMyCQZone, "MyCQZ"}, {txtMyGridText, "MyGrid"}, {txtMyNameText, "MyName"},
+            {txtMySTXStringText, "MySTXString"}, {txtCounty, "County"}, {txtDXCCId, "DXCC_ID"},
+            {txtID, "ID"}, {txtWPXPrefix, "WPXPrefix"}, {txtContinent, "Continent"},
+            {txtSRXString, "SRXString"}, {txtSection, "Section"}}
+    End Function
 
 End Class
