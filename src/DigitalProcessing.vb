@@ -419,7 +419,7 @@ Public Class DigitalProcessing
         Try
             ' While paused, incoming text is kept in pausestring and nothing is printed; it is
             ' replayed ahead of the first message that arrives after the pause ends.
-            If Pause Then
+            If paused Then
                 pausertn(sMsg)
                 Exit Sub
             End If
