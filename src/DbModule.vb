@@ -382,10 +382,10 @@ Module DbModule
 
                         If TempStr <> "" Then
                             If Callst = TempStr Then ExactMatch = True
-                            ' This test covers the two around it: a row matches when its Prefix
-                            ' begins Callst.
-                            If Left(Callst, Len(TempStr)) = TempStr Then ExactMatch = True
-                            If Left(Callst, Len(TempStr)) = TempStr And TempStr = TempStr2 Then ExactMatch = True
+                            ' A row matches when its Prefix is the first ptr characters of Callst;
+                            ' ptr counts down, so the longest fitting prefix wins.
+                            If Left(Callst, ptr) = TempStr Then ExactMatch = True
+                            If Left(Callst, ptr) = TempStr And TempStr = TempStr2 Then ExactMatch = True
                             If ExactMatch Then
                                 dataReader = Nothing
                                 command.Reset()
@@ -421,8 +421,8 @@ Module DbModule
 
                         If TempStr <> "" Then
                             If Callst = TempStr Then ExactMatch = True
-                            If Left(Callst, Len(TempStr)) = TempStr Then ExactMatch = True
-                            If Left(Callst, Len(TempStr)) = TempStr And TempStr = TempStr2 Then ExactMatch = True
+                            If Left(Callst, ptr) = TempStr Then ExactMatch = True
+                            If Left(Callst, ptr) = TempStr And TempStr = TempStr2 Then ExactMatch = True
 
                             If ExactMatch Then
                                 dataReader = Nothing
@@ -433,9 +433,10 @@ Module DbModule
                     End While
                     dataReader = Nothing
                     command.Reset()
+                    If ExactMatch Then Exit For
                 Next
             End If
-            If String.IsNullOrEmpty(TempStr) Then
+            If Not ExactMatch Then
                 Exit Sub
             End If
             If TempStr2 = "K" Then
