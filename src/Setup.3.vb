@@ -490,7 +490,7 @@ Partial Public Class Setup
         If DataGridView1.DataSource Is Nothing Then
             DataGridView1.DataSource = bindingSrc
             For Each field As KeyValuePair(Of TextBox, String) In RecordFields()
-                field.Key.DataBindings.Add("Text", bindingSrc, field.Value)
+                field.Key.DataBindings.Add("Text", bindingSrc, field.Value, False, DataSourceUpdateMode.OnPropertyChanged)
             Next
         End If
         If CurrentID IsNot Nothing AndAlso bindingSrc.Find("ID", CurrentID) >= 0 Then bindingSrc.Position = bindingSrc.Find("ID", CurrentID)
@@ -516,5 +516,155 @@ Partial Public Class Setup
             {txtID, "ID"}, {txtWPXPrefix, "WPXPrefix"}, {txtContinent, "Continent"},
             {txtSRXString, "SRXString"}, {txtSection, "Section"}}
     End Function
+
+    Private Sub BtnFirst_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnFirst.Click
+        bindingSrc.MoveFirst()
+    End Sub
+
+    Private Sub BtnUp1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnUp1.Click
+        bindingSrc.MovePrevious()
+    End Sub
+
+    Private Sub BtnDown1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnDown1.Click
+        bindingSrc.MoveNext()
+    End Sub
+
+    Private Sub BtnLast_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnLast.Click
+        bindingSrc.MoveLast()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the edited fields of the current record in QSOLog.
+    ''' </summary>
+    Private Sub btnRecordUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRecordUpdate.Click
+        If bindingSrc.Current Is Nothing Then Exit Sub
+        bindingSrc.EndEdit()
+        Dim Row As DataRowView = bindingSrc.Current
+        Dim Columns As New List(Of String)
+        If connection.State = ConnectionState.Closed Then connection.Open()
+        command.Parameters.Clear()
+        For Each Column As String In RecordFields().Values
+            Columns.Add(Column & " = @" & Column)
+            command.Parameters.AddWithValue("@" & Column, Row(Column))
+        Next
+        command.CommandText = "Update QSOLog set " & String.Join(", ", Columns) & " where ID = @ID"
+        command.ExecuteNonQuery()
+        UpdateLogDataBiding(Row("ID"))
+    End Sub
+
+    Private Sub btnRecordDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRecordDelete.Click
+        If bindingSrc.Current Is Nothing Then Exit Sub
+        If MsgBox("Delete the QSO with " & bindingSrc.Current("Callsign") & "?", vbYesNo + vbDefaultButton2, "Delete QSO") <> vbYes Then Exit Sub
+        If connection.State = ConnectionState.Closed Then connection.Open()
+        command.Parameters.Clear()
+        command.CommandText = "Delete from QSOLog where ID = @ID"
+        command.Parameters.AddWithValue("@ID", bindingSrc.Current("ID"))
+        command.ExecuteNonQuery()
+        UpdateLogDataBiding(Nothing)
+    End Sub
+
+    Private Sub btnRecordCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRecordCancel.Click
+        bindingSrc.CancelEdit()
+    End Sub
+
+    Private Sub mnuImportADIF_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuImportADIF.Click
+        Dim FileName As String = ChooseFilteredFile("ADIF Files (*.adi;*.adif)|*.adi;*.adif|All files (*.*)|*.*", "", False, Application.StartupPath, "Choose an ADIF File", True)
+        If FileName = "" Then Exit Sub
+        ProcessADIFString(File.ReadAllText(FileName))
+    End Sub
+
+    Private Sub mnuImportWLFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuImportWLFile.Click
+        LoadCtyData()
+    End Sub
+
+    ''' <summary>
+    ''' Downloads the country file from the address in the CtyFileAddress setting to wl_cty.dat in
+    ''' the startup folder and loads it.
+    ''' </summary>
+    Private Sub mnuDownloadWLFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDownloadWLFile.Click
+        Dim Address As String = GetSettings("CtyFileAddress", "https://www.country-files.com/cty/wl_cty.dat")
+        Try
+            Using WC As New Net.WebClient
+                WC.DownloadFile(New Uri(Address), Application.StartupPath & "\wl_cty.dat")
+            End Using
+        Catch ex As Exception
+            MsgBox("Download of " & Address & " failed" & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Download failed")
+            DebugLog("wl_cty.dat Download Failed -->", ex.ToString)
+            Exit Sub
+        End Try
+        LoadCtyData(True)
+    End Sub
+
+    ''' <summary>
+    ''' All Qso's (Tag "0") and By Date (Tag "1"): By Date first asks for the first date and time.
+    ''' </summary>
+    Private Sub mnuExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuExportAllQsos.Click, mnuExportQsosByDate.Click
+        Dim FromTS As Date = Date.MinValue
+        If sender.Tag = "1" Then
+            Using Picker As New DateTimePickerForm
+                Picker.SetPositionFrom(Me)
+                Picker.SetInitialTS(GMTNow().Date)
+                Picker.SetLabel("Export the QSOs from this date and time (GMT) on")
+                If Picker.ShowDialog() <> DialogResult.OK Then Exit Sub
+                FromTS = Picker.SelectedTS()
+            End Using
+        End If
+        Dim FileName As String = ChooseFilteredFile("ADIF Files (*.adi)|*.adi|All files (*.*)|*.*", "DigitalExpress.adi", True, Application.StartupPath, "Export to ADIF File", CheckFileOverWrite:=True)
+        If FileName = "" Then Exit Sub
+        ExportADIF(FileName, FromTS)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the QSOs logged from FromTS on to FileName as ADIF, with the tags AddADIFtoLog reads.
+    ''' </summary>
+    Public Sub ExportADIF(ByVal FileName As String, ByVal FromTS As Date)
+        Dim Log As New System.Text.StringBuilder("Digital Express ADIF export" & vbCrLf & "<PROGRAMID:15>Digital Express <EOH>" & vbCrLf)
+        Dim Table As New DataTable
+        If connection.State = ConnectionState.Closed Then connection.Open()
+        Using adapter As New SQLiteDataAdapter("Select * from QSOLog where TS >= @TS order by TS", connection)
+            adapter.SelectCommand.Parameters.AddWithValue("@TS", uTS(FromTS))
+            adapter.Fill(Table)
+        End Using
+        For Each Row As DataRow In Table.Rows
+            LogRecord = ""
+            For Each Field As String() In ADIFFields
+                Dim Value As String = If(IsDBNull(Row(Field(1))), "", CStr(Row(Field(1))))
+                If Value = "" Then Continue For
+                Select Case Field(0)
+                    Case "QSO_DATE", "QSO_DATE_OFF"
+                        AppendDateField(Field(0), Value)
+                    Case "MODE"
+                        AppendModeField(Field(0), Value)
+                    Case Else
+                        AppendField(Field(0), Value)
+                End Select
+            Next
+            Log.Append(LogRecord & "<EOR>" & vbCrLf)
+        Next
+        File.WriteAllText(FileName, Log.ToString())
+    End Sub
+
+    ''' <summary>
+    ''' The ADIF tag of each exported QSOLog column.
+    ''' </summary>
+    Private Shared ReadOnly ADIFFields As String()() = {
+        ({"CALL", "Callsign"}), ({"QSO_DATE", "QsoDate"}), ({"TIME_ON", "TimeOn"}), ({"QSO_DATE_OFF", "QsoDateOff"}),
+        ({"TIME_OFF", "TimeOff"}), ({"FREQ", "Freq"}), ({"BAND", "Band"}), ({"MODE", "Mode"}), ({"NAME", "Name"}),
+        ({"RST_SENT", "RSTSent"}), ({"RST_RCVD", "RSTRcvd"}), ({"GRIDSQUARE", "GridSquare"}), ({"CQZ", "CQZone"}),
+        ({"ITUZ", "ITUZone"}), ({"STATE", "State"}), ({"IOTA", "Iota"}), ({"QTH", "QTH"}), ({"CNTY", "County"}),
+        ({"CONT", "Continent"}), ({"DXCC", "DXCC_ID"}), ({"PFX", "WPXPrefix"}), ({"ARRL_SECT", "Section"}),
+        ({"STX", "SentNr"}), ({"SRX", "RcvNr"}), ({"SRX_STRING", "SRXString"}), ({"NOTES", "Notes"}),
+        ({"STATION_CALLSIGN", "MyCall"}), ({"MY_NAME", "MyName"}), ({"MY_GRIDSQUARE", "MyGrid"}),
+        ({"MY_CQ_ZONE", "MyCQZ"}), ({"MY_ITU_ZONE", "MyITU"}), ({"MY_IOTA", "MyIota"}), ({"MY_STATE", "MyState"}),
+        ({"MY_COUNTY", "MyCnty"}), ({"MY_CITY", "MyQTH"})}
+
+    Private Sub mnuDeleteAllQsos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDeleteAllQsos.Click
+        If MsgBox("Delete all QSOs in the database?", vbYesNo + vbDefaultButton2 + vbExclamation, "Delete All QSOs") <> vbYes Then Exit Sub
+        If connection.State = ConnectionState.Closed Then connection.Open()
+        command.Parameters.Clear()
+        command.CommandText = "Delete from QSOLog"
+        command.ExecuteNonQuery()
+        UpdateLogDataBiding(Nothing)
+    End Sub
 
 End Class
