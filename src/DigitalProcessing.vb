@@ -153,6 +153,7 @@ Public Class DigitalProcessing
                     'keep all these lines within the loop of the while statement above in order
                     'to color all occurances of the search item
                     rtb.SelectionStart = Start
+                    rtb.SelectionLength = FindString_Len       'length of found text
                     ' Removing a highlight resets the foreground to lColor and the background to
                     ' the RXWindowBackColor setting, read as an ARGB integer.
                     If removeHighlight Then
@@ -167,7 +168,6 @@ Public Class DigitalProcessing
                                 rtb.SelectionBackColor = lColor  ' changers colors behind the text
                         End Select
                     End If
-                    rtb.SelectionLength = FindString_Len       'length of found text
                     ' Stops once a match reaches the end of the text captured in cs, as no further
                     ' match can begin there.
                     If Start + FindString_Len >= cs.Length Then Exit While
