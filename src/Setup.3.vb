@@ -486,6 +486,9 @@ Partial Public Class Setup
             adapter.Fill(table)
         End Using
         If bindingSrc Is Nothing Then bindingSrc = New BindingSource
+        ' Mono's grid fails to size cells of columns added while rows exist, so the columns are
+        ' sized once the grid is bound.
+        DataGridView1.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
         bindingSrc.DataSource = table
         If DataGridView1.DataSource Is Nothing Then
             DataGridView1.DataSource = bindingSrc
@@ -493,6 +496,7 @@ Partial Public Class Setup
                 field.Key.DataBindings.Add("Text", bindingSrc, field.Value, False, DataSourceUpdateMode.OnPropertyChanged)
             Next
         End If
+        DataGridView1.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
         If CurrentID IsNot Nothing AndAlso bindingSrc.Find("ID", CurrentID) >= 0 Then bindingSrc.Position = bindingSrc.Find("ID", CurrentID)
         lblQsoTotal.Text = "QSO Total: " & table.Rows.Count
     End Sub
