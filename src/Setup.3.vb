@@ -486,17 +486,22 @@ Partial Public Class Setup
             adapter.Fill(table)
         End Using
         If bindingSrc Is Nothing Then bindingSrc = New BindingSource
-        ' Mono's grid fails to size cells of columns added while rows exist, so the columns are
-        ' sized once the grid is bound.
+        ' Mono's grid fails to size the cells of columns added while rows exist, as it does on
+        ' binding and again when its handle is made, so the columns are sized once they are bound.
         DataGridView1.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
+        ' Mono's grid keeps its current row when the list shrinks under it, so the first row is
+        ' made current before the list is replaced.
+        bindingSrc.MoveFirst()
         bindingSrc.DataSource = table
         If DataGridView1.DataSource Is Nothing Then
+            ' QSOs come from import; a new-row line in the grid would add an empty record.
+            DataGridView1.AllowUserToAddRows = False
             DataGridView1.DataSource = bindingSrc
             For Each field As KeyValuePair(Of TextBox, String) In RecordFields()
                 field.Key.DataBindings.Add("Text", bindingSrc, field.Value, False, DataSourceUpdateMode.OnPropertyChanged)
             Next
         End If
-        DataGridView1.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
+        DataGridView1.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
         If CurrentID IsNot Nothing AndAlso bindingSrc.Find("ID", CurrentID) >= 0 Then bindingSrc.Position = bindingSrc.Find("ID", CurrentID)
         lblQsoTotal.Text = "QSO Total: " & table.Rows.Count
     End Sub
@@ -567,8 +572,12 @@ Partial Public Class Setup
         UpdateLogDataBiding(Nothing)
     End Sub
 
+    ''' <summary>
+    ''' Drops the edits of the current record by reading it again from QSOLog.
+    ''' </summary>
     Private Sub btnRecordCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRecordCancel.Click
-        bindingSrc.CancelEdit()
+        If bindingSrc.Current Is Nothing Then Exit Sub
+        UpdateLogDataBiding(bindingSrc.Current("ID"))
     End Sub
 
     Private Sub mnuImportADIF_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuImportADIF.Click
