@@ -502,7 +502,8 @@ Partial Public Class Setup
             Next
         End If
         DataGridView1.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
-        If CurrentID IsNot Nothing AndAlso bindingSrc.Find("ID", CurrentID) >= 0 Then bindingSrc.Position = bindingSrc.Find("ID", CurrentID)
+        Dim Current As Integer = If(CurrentID Is Nothing, -1, bindingSrc.Find("ID", CurrentID))
+        If Current >= 0 Then bindingSrc.Position = Current
         lblQsoTotal.Text = "QSO Total: " & table.Rows.Count
     End Sub
 
