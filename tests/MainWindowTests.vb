@@ -94,21 +94,17 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub ClosingKeepsTheWindowPlaceAndTheNextStartRestoresIt()
-        Dim Saved = iniFileName
-        iniFileName = Path.Combine(Path.GetTempPath(), "de-window-" & Guid.NewGuid().ToString() & ".ini")
-        Try
-            Dim Main = UI.Main()
-            UI.Run(Sub()
-                       Main.SetBounds(120, 80, 650, 460)
-                       Main.Close()
-                       Assert.Equal(ConnectionState.Closed, connection.State)
-                   End Sub)
-            Assert.Equal({"120", "80", "650", "460"}, {GetSettings("WNDLeft", ""), GetSettings("WNDTop", ""), GetSettings("WNDWidth", ""), GetSettings("WNDHeight", "")})
-            Main = UI.Main()
-            UI.Run(Sub() Assert.Equal(New Rectangle(120, 80, 650, 460), Main.Bounds))
-        Finally
-            File.Delete(iniFileName)
-            iniFileName = Saved
-        End Try
+        UI.WithSettingsFile(
+            Sub()
+                Dim Main = UI.Main()
+                UI.Run(Sub()
+                           Main.SetBounds(120, 80, 650, 460)
+                           Main.Close()
+                           Assert.Equal(ConnectionState.Closed, connection.State)
+                       End Sub)
+                Assert.Equal({"120", "80", "650", "460"}, {GetSettings("WNDLeft", ""), GetSettings("WNDTop", ""), GetSettings("WNDWidth", ""), GetSettings("WNDHeight", "")})
+                Main = UI.Main()
+                UI.Run(Sub() Assert.Equal(New Rectangle(120, 80, 650, 460), Main.Bounds))
+            End Sub)
     End Sub
 End Class

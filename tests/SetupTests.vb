@@ -40,47 +40,43 @@ Public Class SetupTests
 
     <Fact>
     Public Sub SetupShowsTheSettingsAndKeepsTheChanges()
-        Dim Saved = iniFileName
-        iniFileName = Path.Combine(Path.GetTempPath(), "de-setup-" & Guid.NewGuid().ToString() & ".ini")
-        Try
-            UI.Main()
-            MyCall = "W1AW" : MyName = "Hiram" : MyITU = "8" : SentNR = 5 : DupeType = 3
-            CallTextHighLight = "BackGround" : CallColor = Color.Green
-            Dim Window = OpenSetup()
-            UI.Run(Sub()
-                       Assert.Equal("W1AW", Window.txtMyCall.Text)
-                       Assert.Equal("Hiram", Window.txtMyName.Text)
-                       Assert.Equal("8", Window.txtMyITUZ.Text)
-                       Assert.Equal("5", Window.txtStartingNr.Text)
-                       Assert.True(Window.chkColorBackground.Checked)
-                       Assert.False(Window.chkColorForeground.Checked)
-                       Assert.Equal(Color.Green.ToArgb(), Window.btnRXWindowCallColor.BackColor.ToArgb())
-                       Assert.Equal({False, False, False, True, False}, {Window.ChkDupe0.Checked, Window.ChkDupe1.Checked, Window.ChkDupe2.Checked, Window.ChkDupe3.Checked, Window.ChkDupe4.Checked})
-                       Window.txtMyCall.Text = "K1ABC"
-                       Window.txtStartingNr.Text = "12"
-                       Window.ChkDupe1.Checked = True
-                       Window.chkColorForeground.Checked = True
-                       Assert.Equal({False, True, False, False, False}, {Window.ChkDupe0.Checked, Window.ChkDupe1.Checked, Window.ChkDupe2.Checked, Window.ChkDupe3.Checked, Window.ChkDupe4.Checked})
-                       Assert.False(Window.chkColorBackground.Checked)
-                       ' The checked box stays checked until another is chosen.
-                       Window.ChkDupe1.Checked = False
-                       Assert.True(Window.ChkDupe1.Checked)
-                       Window.btnRXWindowMycallColor.BackColor = Color.Orange
-                       Window.Close()
-                   End Sub)
-            Assert.Equal("K1ABC", MyCall)
-            Assert.Equal(12, SentNR)
-            Assert.Equal(1, DupeType)
-            Assert.Equal("ForeGround", CallTextHighLight)
-            Assert.Equal(Color.Orange.ToArgb(), MYCallColor.ToArgb())
-            Assert.Equal("K1ABC", GetSettings("MyCall", ""))
-            Assert.Equal("1", GetSettings("DupeType", ""))
-            Assert.Equal("ForeGround", GetSettings("CallTextHighLight", ""))
-            Assert.Equal(CStr(Color.Orange.ToArgb()), GetSettings("RXWindowMycallColor", ""))
-        Finally
-            File.Delete(iniFileName)
-            iniFileName = Saved
-        End Try
+        UI.WithSettingsFile(
+            Sub()
+                UI.Main()
+                MyCall = "W1AW" : MyName = "Hiram" : MyITU = "8" : SentNR = 5 : DupeType = 3
+                CallTextHighLight = "BackGround" : CallColor = Color.Green
+                Dim Window = OpenSetup()
+                UI.Run(Sub()
+                           Assert.Equal("W1AW", Window.txtMyCall.Text)
+                           Assert.Equal("Hiram", Window.txtMyName.Text)
+                           Assert.Equal("8", Window.txtMyITUZ.Text)
+                           Assert.Equal("5", Window.txtStartingNr.Text)
+                           Assert.True(Window.chkColorBackground.Checked)
+                           Assert.False(Window.chkColorForeground.Checked)
+                           Assert.Equal(Color.Green.ToArgb(), Window.btnRXWindowCallColor.BackColor.ToArgb())
+                           Assert.Equal({False, False, False, True, False}, {Window.ChkDupe0.Checked, Window.ChkDupe1.Checked, Window.ChkDupe2.Checked, Window.ChkDupe3.Checked, Window.ChkDupe4.Checked})
+                           Window.txtMyCall.Text = "K1ABC"
+                           Window.txtStartingNr.Text = "12"
+                           Window.ChkDupe1.Checked = True
+                           Window.chkColorForeground.Checked = True
+                           Assert.Equal({False, True, False, False, False}, {Window.ChkDupe0.Checked, Window.ChkDupe1.Checked, Window.ChkDupe2.Checked, Window.ChkDupe3.Checked, Window.ChkDupe4.Checked})
+                           Assert.False(Window.chkColorBackground.Checked)
+                           ' The checked box stays checked until another is chosen.
+                           Window.ChkDupe1.Checked = False
+                           Assert.True(Window.ChkDupe1.Checked)
+                           Window.btnRXWindowMycallColor.BackColor = Color.Orange
+                           Window.Close()
+                       End Sub)
+                Assert.Equal("K1ABC", MyCall)
+                Assert.Equal(12, SentNR)
+                Assert.Equal(1, DupeType)
+                Assert.Equal("ForeGround", CallTextHighLight)
+                Assert.Equal(Color.Orange.ToArgb(), MYCallColor.ToArgb())
+                Assert.Equal("K1ABC", GetSettings("MyCall", ""))
+                Assert.Equal("1", GetSettings("DupeType", ""))
+                Assert.Equal("ForeGround", GetSettings("CallTextHighLight", ""))
+                Assert.Equal(CStr(Color.Orange.ToArgb()), GetSettings("RXWindowMycallColor", ""))
+            End Sub)
     End Sub
 
     <Fact>
@@ -177,41 +173,40 @@ Public Class SetupTests
 
     <Fact>
     Public Sub DownloadMenuFetchesAndLoadsTheCountryFile()
-        Dim Saved = iniFileName
-        iniFileName = Path.Combine(Path.GetTempPath(), "de-download-" & Guid.NewGuid().ToString() & ".ini")
-        Dim Listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        Listener.Start()
-        Dim Port = CType(Listener.LocalEndpoint, Net.IPEndPoint).Port
-        Dim Server = Threading.Tasks.Task.Run(
+        UI.WithSettingsFile(
             Sub()
-                Using Client = Listener.AcceptTcpClient(), Stream = Client.GetStream()
-                    Dim Request(4095) As Byte
-                    Stream.Read(Request, 0, Request.Length)
-                    Dim Body = Text.Encoding.ASCII.GetBytes(DatabaseTests.CountryFile)
-                    Dim Head = Text.Encoding.ASCII.GetBytes("HTTP/1.0 200 OK" & vbCrLf & "Content-Length: " & Body.Length & vbCrLf & vbCrLf)
-                    Stream.Write(Head, 0, Head.Length)
-                    Stream.Write(Body, 0, Body.Length)
-                End Using
+                Dim Listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+                Listener.Start()
+                Dim Port = CType(Listener.LocalEndpoint, Net.IPEndPoint).Port
+                Dim Server = Threading.Tasks.Task.Run(
+                    Sub()
+                        Using Client = Listener.AcceptTcpClient(), Stream = Client.GetStream()
+                            Dim Request(4095) As Byte
+                            Stream.Read(Request, 0, Request.Length)
+                            Dim Body = Text.Encoding.ASCII.GetBytes(DatabaseTests.CountryFile)
+                            Dim Head = Text.Encoding.ASCII.GetBytes("HTTP/1.0 200 OK" & vbCrLf & "Content-Length: " & Body.Length & vbCrLf & vbCrLf)
+                            Stream.Write(Head, 0, Head.Length)
+                            Stream.Write(Body, 0, Body.Length)
+                        End Using
+                    End Sub)
+                Try
+                    File.Delete(Path.Combine(Application.StartupPath, "wl_cty.dat"))
+                    SaveSettings("CtyFileAddress", "http://127.0.0.1:" & Port & "/wl_cty.dat")
+                    Dim Window = OpenSetup()
+                    Dim Said = UI.Run(Sub() Window.mnuDownloadWLFile.PerformClick())
+                    Assert.Contains(Said, Function(Message) Message.Contains("complete"))
+                    Assert.Equal(DatabaseTests.CountryFile, File.ReadAllText(Path.Combine(Application.StartupPath, "wl_cty.dat")))
+                    Server.Wait()
+                    Listener.Stop()
+                    ' Nothing listens there any more: the download fails and says so.
+                    Said = UI.Run(Sub()
+                                      Window.mnuDownloadWLFile.PerformClick()
+                                      Window.Close()
+                                  End Sub)
+                    Assert.Contains(Said, Function(Message) Message.Contains("failed"))
+                Finally
+                    Listener.Stop()
+                End Try
             End Sub)
-        Try
-            File.Delete(Path.Combine(Application.StartupPath, "wl_cty.dat"))
-            SaveSettings("CtyFileAddress", "http://127.0.0.1:" & Port & "/wl_cty.dat")
-            Dim Window = OpenSetup()
-            Dim Said = UI.Run(Sub() Window.mnuDownloadWLFile.PerformClick())
-            Assert.Contains(Said, Function(Message) Message.Contains("complete"))
-            Assert.Equal(DatabaseTests.CountryFile, File.ReadAllText(Path.Combine(Application.StartupPath, "wl_cty.dat")))
-            Server.Wait()
-            Listener.Stop()
-            ' Nothing listens there any more: the download fails and says so.
-            Said = UI.Run(Sub()
-                              Window.mnuDownloadWLFile.PerformClick()
-                              Window.Close()
-                          End Sub)
-            Assert.Contains(Said, Function(Message) Message.Contains("failed"))
-        Finally
-            Listener.Stop()
-            File.Delete(iniFileName)
-            iniFileName = Saved
-        End Try
     End Sub
 End Class

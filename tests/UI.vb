@@ -70,6 +70,20 @@ Public NotInheritable Class UI
     End Function
 
     ''' <summary>
+    ''' Runs Body with the settings kept in a new, empty Settings file, then puts the program's back.
+    ''' </summary>
+    Public Shared Sub WithSettingsFile(ByVal Body As Action)
+        Dim Saved = iniFileName
+        iniFileName = IO.Path.Combine(IO.Path.GetTempPath(), "de-settings-" & Guid.NewGuid().ToString() & ".ini")
+        Try
+            Body()
+        Finally
+            IO.File.Delete(iniFileName)
+            iniFileName = Saved
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Lets the window thread handle what is queued for it, e.g. layout after text was added.
     ''' </summary>
     Public Shared Sub Pump()
