@@ -6,7 +6,7 @@ Public Class CountryClass
     Private mvarCQZone As Integer
     Private mvarIARUZone As Integer
     Private mvarContinent As String
-    Private mvarGMTCorrection As Integer
+    Private mvarGMTCorrection As Double
     Private mvarIsSpecificCQZone As Boolean
     Private mvarIsSpecificIARUZone As Boolean
     Private mvarIsStarred As Boolean
@@ -76,11 +76,11 @@ Public Class CountryClass
         End Set
     End Property
 
-    Public Property GMTCorrection() As Integer
+    Public Property GMTCorrection() As Double
         Get
             GMTCorrection = mvarGMTCorrection
         End Get
-        Set(ByVal Value As Integer)
+        Set(ByVal Value As Double)
             mvarGMTCorrection = Value
         End Set
     End Property

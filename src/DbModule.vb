@@ -35,12 +35,13 @@ Module DbModule
     ''' <summary>
     ''' Reloads DXCC, Prefixes and CtyPrefix from a country data file. With ForceReload the dialog
     ''' is skipped and wl_cty.dat in the startup folder is used. If that file is missing, FileOpen
-    ''' throws and the load ends silently with the tables untouched.
+    ''' throws and the load ends with a message and the tables untouched.
     ''' </summary>
     Public Sub LoadCtyData(Optional ForceReload As Boolean = False)
         Dim inpFilename As String
         Dim tmpLine, Masterprefix As String
         Dim fileNum As Integer = 1
+        Dim tr As SQLiteTransaction = Nothing
 
         Masterprefix = ""
         Try
@@ -86,6 +87,10 @@ Module DbModule
 
             FileOpen(fileNum, inpFilename, OpenMode.Input, OpenAccess.Default, OpenShare.Shared)
 
+            ' The deletes and every insert below run inside tr. An exception jumps past both Commit
+            ' and the completion message, and the Catch rolls tr back, so the old tables stay.
+            If connection.State = ConnectionState.Closed Then connection.Open()
+            tr = connection.BeginTransaction()
             'Delete pre-existing table contents
             command.CommandText = "Delete from DXCC"
             command.ExecuteNonQuery()
@@ -93,9 +98,6 @@ Module DbModule
             command.ExecuteNonQuery()
             command.CommandText = "Delete from CtyPrefix"
             command.ExecuteNonQuery()
-            ' Every insert below runs inside tr. An exception jumps past both Commit and the
-            ' completion message.
-            Dim tr As SQLiteTransaction = connection.BeginTransaction()
 
             'Read lines from file and decode
                 While Not EOF(fileNum)
@@ -124,7 +126,8 @@ Module DbModule
             tr.Commit()
             MsgBox("Reload of " + inpFilename + " complete. ")
         Catch ex As Exception
-
+            If tr IsNot Nothing Then tr.Rollback()
+            MsgBox("Reload of " + inpFilename + " failed; the country data is unchanged." + vbNewLine + vbNewLine + ex.Message, MsgBoxStyle.Critical, "Country file")
         End Try
 
         ' This runs after success and failure alike, so the file opened for loading is always
@@ -222,8 +225,8 @@ Module DbModule
                 TmpLine = Mid(TmpLine, 1, (Len(TmpLine) - 1)) + ","
             End If
 
-            ' Each pass takes the text up to the next comma, so every entry must end with a comma.
-            ' The ";" to "," swap above makes that true for the last entry of a record.
+            ' Each pass takes the text up to the next comma. The ";" to "," swap above gives the last
+            ' entry of a record its comma; an entry with none ends the line.
             Do Until Len(TmpLine) = 0
                 Cmd = "Replace into Prefixes (MasterPrefix, IsStarred, IARUZone, CQZone, Prefix, IsCall) Values ("
 
@@ -265,7 +268,7 @@ Module DbModule
                 End If
                 command.CommandText = Cmd
                 command.ExecuteNonQuery()
-                TmpLine = Mid(TmpLine, InStr(TmpLine, ",") + 1)
+                TmpLine = If(InStr(TmpLine, ",") > 0, Mid(TmpLine, InStr(TmpLine, ",") + 1), "")
             Loop
 
         Catch ex As Exception
@@ -454,7 +457,7 @@ Module DbModule
             Dim iaruValue As New Nullable(Of Short)
             Dim Namevalue As String
             Dim ContValue As String = Nothing
-            Dim GMTValue As Integer
+            Dim GMTValue As Double
             Dim LatValue As Double
             Dim LongValue As Double
 
@@ -485,9 +488,7 @@ Module DbModule
                     Country.Latitude = LatValue
                     LongValue = CDbl(dataReader("Longitude"))
                     Country.Longitude = LongValue
-                    ' CInt rounds half to even, so a stored offset of 5.5 becomes 6 and 4.5
-                    ' becomes 4.
-                    GMTValue = CInt(dataReader("GMTCorrection"))
+                    GMTValue = CDbl(dataReader("GMTCorrection"))
                     Country.GMTCorrection = GMTValue
                 End While
 

@@ -15,7 +15,9 @@ Public Class DatabaseTests
         "Hawaii:                   31:  61:  OC:   21.12:   157.48:    10.0:  KH6:" & vbCrLf &
         "    AH6,KH6,NH6,WH6," & vbCrLf &
         "    =K1HI;" & vbCrLf &
-        "#KH6: KH7K(31)[61];" & vbCrLf
+        "#KH6: KH7K(31)[61];" & vbCrLf &
+        "India:                    22:  41:  AS:   22.50:   -77.58:    -5.5:  VU:" & vbCrLf &
+        "    AT,VU" & vbCrLf
 
     ''' <summary>
     ''' Starts the program, which opens the database, and empties the log.
@@ -61,11 +63,20 @@ Public Class DatabaseTests
                        FindCountry(Lookup(0))
                        Assert.Equal(Lookup(1), DigitalExpress.My.MyProject.Forms.Form1.rtbDxInfo.Text)
                    Next
+                   ' The last line lacks its ";", and the half-hour offset stays whole.
+                   FindCountry("VU2ABC")
+                   Assert.Equal("VU: AS/INDIA, Zn 22, DXCC: 324", DigitalExpress.My.MyProject.Forms.Form1.rtbDxInfo.Text)
+                   Assert.Equal(-5.5, Country.GMTCorrection)
                    ' A call that no prefix fits leaves the last country in place.
                    FindCountry("Q9ZZZ")
-                   Assert.Equal("K", Country.CountryPrefix)
-                   Assert.Equal(291, Country.DXCCID)
+                   Assert.Equal("VU", Country.CountryPrefix)
+                   Assert.Equal(324, Country.DXCCID)
                End Sub)
+        ' A file that fails partway says so and leaves the loaded country data as it was.
+        File.WriteAllText(Path.Combine(Application.StartupPath, "wl_cty.dat"), "#KH6: KH7K(XX)[61];" & vbCrLf & CountryFile)
+        Assert.Contains(UI.Run(Sub() LoadCtyData(True)), Function(Text) Text.Contains("failed"))
+        UI.Run(Sub() FindCountry("W1AW"))
+        Assert.Equal(291, Country.DXCCID)
     End Sub
 
     <Fact>
