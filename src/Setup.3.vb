@@ -63,11 +63,6 @@ Partial Public Class Setup
             Dim Position As Integer = 0
 
 
-            ' These flags cover the whole file, not one record. If any record has TIME_OFF,
-            ' TIME_ON is left out of the timestamp of every record.
-            If InStr(1, fullAdifString, "TIME_OFF", CompareMethod.Text) > 0 Then TimeOffFound = True
-            If InStr(1, fullAdifString, "QSO_DATE_OFF", CompareMethod.Text) > 0 Then QSODateOffFound = True
-
             ' Skips the header. The +5 is the length of "<EOH>". Without a header, Position stays
             ' 0 and scanning starts at the top.
             If fullAdifString.IndexOf("<EOH>", 0, StringComparison.InvariantCultureIgnoreCase) > 0 Then
@@ -87,9 +82,9 @@ Partial Public Class Setup
 
             OneRec = fullAdifString
 
-            ' Counts only the spans that run from a <CALL tag to <EOR>. The count is used just to
-            ' size the progress bar.
-            Dim ro As MatchCollection = Regex.Matches(OneRec, "(?=<CALL).+?(<EOR>)", (RegexOptions.IgnoreCase))
+            ' Counts only the spans that run from a <CALL tag to <EOR>, across line breaks. The count
+            ' is used just to size the progress bar.
+            Dim ro As MatchCollection = Regex.Matches(OneRec, "(?=<CALL).+?(<EOR>)", (RegexOptions.IgnoreCase Or RegexOptions.Singleline))
             QsoCount = ro.Count
             ProgressBar1.Minimum = 0
             ' CurrentQso starts at 1 and rises once per <EOR>, so the +2 keeps Value within range.
@@ -110,6 +105,11 @@ Partial Public Class Setup
 
                 ' Moves past "<EOR>" so the next record's search begins after it.
                 endrecord = endrecord + 5
+
+                ' These flags cover this record alone. If it has TIME_OFF, TIME_ON is left out of
+                ' its timestamp; if it has QSO_DATE_OFF, QSO_DATE is.
+                TimeOffFound = InStr(1, fullAdifString.Substring(Position, endrecord - Position), "TIME_OFF", CompareMethod.Text) > 0
+                QSODateOffFound = InStr(1, fullAdifString.Substring(Position, endrecord - Position), "QSO_DATE_OFF", CompareMethod.Text) > 0
 
                 InRec = Position
 
@@ -296,8 +296,7 @@ Partial Public Class Setup
                 Case "QSO_DATE"
                     QsoData(29, 1) = ADIFDataIn
 
-                    ' The flag covers the whole file, so in a record without QSO_DATE_OFF no date
-                    ' goes into TimeStamp.
+                    ' The date goes into TimeStamp from QSO_DATE_OFF where the record has one.
                     If QSODateOffFound = True Then Exit Function
 
                     TimeStamp = New DateTime(Integer.Parse(ADIFDataIn.Substring(0, 4), System.Globalization.NumberFormatInfo.InvariantInfo), Integer.Parse(ADIFDataIn.Substring(4, 2), System.Globalization.NumberFormatInfo.InvariantInfo), Integer.Parse(ADIFDataIn.Substring(6, 2), System.Globalization.NumberFormatInfo.InvariantInfo)).AddTicks(TimeStamp.Ticks)
@@ -338,7 +337,7 @@ Partial Public Class Setup
                     QsoData(27, 1) = ADIFDataIn
                 Case "SRX_STRING"
                     QsoData(28, 1) = ADIFDataIn
-                Case "ANDRESS"
+                Case "ADDRESS"
                     QsoData(30, 1) = ADIFDataIn
                 Case "DXCC"
                     QsoData(31, 1) = ADIFDataIn
@@ -425,15 +424,15 @@ Partial Public Class Setup
             End If
 
 
-            ' Clears every field and resets TimeStamp to zero ticks, so nothing from this record
-            ' carries into the next one. This reset is skipped when the insert throws.
-            Array.Clear(QsoData, 0, QsoData.Length)
-            TimeStamp = Nothing
-
         Catch ex As Exception
             DebugLog("LogADIFQso - Error", ex.Message & " - " & ex.StackTrace)
+            MsgBox("The QSO with " & QsoData(0, 1) & " was not saved." & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Critical, " Fail to save data.")
             Exit Sub
         Finally
+            ' Clears every field and resets TimeStamp to zero ticks, so nothing from this record
+            ' carries into the next one, saved or not.
+            Array.Clear(QsoData, 0, QsoData.Length)
+            TimeStamp = Nothing
             dbCommand = ""
             connection.Close()
         End Try

@@ -5,10 +5,13 @@ Imports System.Data.SQLite
 ''' and country-file import and export.
 ''' </summary>
 Public Class SetupTests
+    ''' <summary>
+    ''' Lines end in LF alone, and each record ends on a line of its own.
+    ''' </summary>
     Private Const TwoQsos As String =
-        "Made by a test <ADIF_VER:5>3.1.4 <EOH>" & vbCrLf &
-        "<CALL:5>K1ABC <QSO_DATE:8>20240115 <TIME_ON:4>1230 <BAND:3>20m <FREQ:9>14.080000 <MODE:4>MFSK <SUBMODE:3>FT4 <NAME:3>Bob <RST_SENT:3>-10 <RST_RCVD:3>-12 <GRIDSQUARE:4>FN42 <EOR>" & vbCrLf &
-        "<CALL:4>W1AW <QSO_DATE:8>20240116 <TIME_ON:4>1230 <TIME_OFF:4>1235 <BAND:3>40m <FREQ:5>7.080 <MODE:4>RTTY <NAME:5>Hiram <STATE:2>CT <EOR>" & vbCrLf
+        "Made by a test <ADIF_VER:5>3.1.4 <EOH>" & vbLf &
+        "<CALL:5>K1ABC <QSO_DATE:8>20240115 <TIME_ON:4>1230 <BAND:3>20m <FREQ:9>14.080000 <MODE:4>MFSK <SUBMODE:3>FT4 <NAME:3>Bob <RST_SENT:3>-10 <RST_RCVD:3>-12 <GRIDSQUARE:4>FN42" & vbLf & "<EOR>" & vbLf &
+        "<CALL:4>W1AW <QSO_DATE:8>20240116 <TIME_ON:4>1230 <QSO_DATE_OFF:8>20240116 <TIME_OFF:4>1235 <BAND:3>40m <FREQ:5>7.080 <MODE:4>RTTY <NAME:5>Hiram <STATE:2>CT" & vbLf & "<EOR>" & vbLf
 
     Private Shared Function OpenSetup() As Setup
         Dim Main = UI.Main()
@@ -85,8 +88,9 @@ Public Class SetupTests
         Dim Rows = LogRows()
         Assert.Equal(2, Rows.Rows.Count)
         Dim First = Rows.Rows(0)
-        Assert.Equal({"K1ABC", "FT4", "20m", "14.080000", "Bob", "-10", "-12", "FN42", "20240115", "1230"},
-                     {First("Callsign"), First("Mode"), First("Band"), First("Freq"), First("Name"), First("RSTSent"), First("RSTRcvd"), First("GridSquare"), First("QsoDate"), First("TimeOn")})
+        ' Only the second record has the off date and time; the first is timed by its own.
+        Assert.Equal({"K1ABC", "FT4", "20m", "14.080000", "Bob", "-10", "-12", "FN42", "20240115", "1230", "2024-01-15 12:30:00"},
+                     {First("Callsign"), First("Mode"), First("Band"), First("Freq"), First("Name"), First("RSTSent"), First("RSTRcvd"), First("GridSquare"), First("QsoDate"), First("TimeOn"), First("TS")})
         Dim Second = Rows.Rows(1)
         Assert.Equal({"W1AW", "RTTY", "Hiram", "CT", "1235", "2024-01-16 12:35:00"},
                      {Second("Callsign"), Second("Mode"), Second("Name"), Second("State"), Second("TimeOff"), Second("TS")})
@@ -98,6 +102,35 @@ Public Class SetupTests
                    Assert.False(IsDuplicate("K9XYZ"))
                    Window.Close()
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AdifImportTellsOfAnUnsavedQsoAndAnErrorLeavesTheDatabaseUsable()
+        DatabaseTests.LoadCountryFile()
+        DatabaseTests.OpenWithEmptyLog()
+        ' The database refuses one record, as it would when full or locked.
+        command.CommandText = "Create Trigger RefuseQso Before Insert On QSOLog When NEW.Callsign = 'K9BAD' Begin Select Raise(Abort, 'refused'); End"
+        command.ExecuteNonQuery()
+        Try
+            Dim Window = OpenSetup()
+            Dim Said = UI.Run(Sub()
+                                  Window.ProcessADIFString("<CALL:5>K9BAD <NAME:3>Bad <QSO_DATE:8>20240115 <TIME_ON:4>1230 <EOR>" &
+                                                           "<CALL:4>W1AW <QSO_DATE:8>20240116 <TIME_ON:4>1300 <EOR>" &
+                                                           "<CALL:5>K1ABC <BROKEN>1 <EOR>")
+                                  ' The import ended at the broken tag; the country file still loads after it.
+                                  LoadCtyData(True)
+                                  Window.Close()
+                              End Sub)
+            Assert.Contains(Said, Function(Text) Text.Contains("K9BAD was not saved"))
+            Assert.Contains(Said, Function(Text) Text.Contains("complete"))
+            ' The refused record's fields and time do not carry into the next one.
+            Dim Saved = LogRows().Rows.Cast(Of DataRow).Single()
+            Assert.Equal({"W1AW", DBNull.Value, "2024-01-16 13:00:00"}, {Saved("Callsign"), Saved("Name"), Saved("TS")})
+        Finally
+            If connection.State = ConnectionState.Closed Then connection.Open()
+            command.CommandText = "Drop Trigger RefuseQso"
+            command.ExecuteNonQuery()
+        End Try
     End Sub
 
     <Fact>
