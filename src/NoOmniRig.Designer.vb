@@ -52,7 +52,7 @@ Partial Class NoOmniRig
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(332, 15)
         Me.Label2.TabIndex = 1
-        Me.Label2.Text = "http://www.dxatlas.com/OmniRig/Files/OmniRig.zip"
+        Me.Label2.Text = "https://www.dxatlas.com/OmniRig/Files/OmniRig.zip"
         '
         'Label3
         '

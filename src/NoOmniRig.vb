@@ -17,7 +17,7 @@ Public Class NoOmniRig
             AddHandler WC.DownloadProgressChanged, AddressOf ShowDownloadProgress
             AddHandler WC.DownloadFileCompleted, AddressOf OnDownloadComplete
 
-            WC.DownloadFileAsync(New Uri("http://www.dxatlas.com/OmniRig/Files/OmniRig.zip"), DF)
+            WC.DownloadFileAsync(New Uri("https://www.dxatlas.com/OmniRig/Files/OmniRig.zip"), DF)
         End Using
     End Sub
 
