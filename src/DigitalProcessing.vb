@@ -398,7 +398,7 @@ Public Class DigitalProcessing
         End With
 
         If Len(GetWordUnderMouse) > 0 Then
-            ScrubSelectedData(GetWordUnderMouse)
+            GetWordUnderMouse = ScrubSelectedData(GetWordUnderMouse)
         End If
 
     End Function
@@ -522,7 +522,7 @@ Public Class DigitalProcessing
                 Trimcall = Left(SCall, p + 3)
             End If
         Next
-        Trimcall = SCall
+        If Trimcall = "" Then Trimcall = SCall
     End Function
 
     Public Sub CloseHostForm()

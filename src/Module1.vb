@@ -53,7 +53,7 @@ Module Module1
         Public wPid As Short
         Public vDriverVersion As Integer
         '''TCHAR->WCHAR[MAXPNAMELEN]
-        <System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.ByValTStr, SizeConst:=52)>
+        <System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.ByValTStr, SizeConst:=32)>
         Public szPname As String
         '''DWORD->int
         Public dwFormats As Integer
@@ -733,9 +733,9 @@ L0:     Return Ret
         lineStr = Trim(aString)
         alltokens = AllButLastToken(aString, delim)
         If Len(alltokens) > 0 Then
-            ' alltokens ends with the last delimiter, so Mid starts at that delimiter and Trim
-            ' removes it. "CQ DE W1AW" gives alltokens "CQ DE " of length 6 and the result "W1AW".
-            LastToken = Trim(Mid(lineStr, Len(alltokens)))
+            ' alltokens ends with the last delimiter, so Mid starts just after it. "CQ DE W1AW"
+            ' gives alltokens "CQ DE " of length 6 and the result "W1AW".
+            LastToken = Trim(Mid(lineStr, Len(alltokens) + 1))
         Else
             LastToken = lineStr
         End If
@@ -895,11 +895,13 @@ L0:     Return Ret
         Dim aStr2 As String
         aStr2 = RemoveChar(aStr, aChar)
         ' The loop repeats until RemoveChar reports that nothing was found. "A-B-C" gives "AB-C",
-        ' then "ABC", then "" stops the loop and "ABC" is returned.
+        ' then "ABC", then "" stops the loop and "ABC" is returned. "--" stops at "-", whose
+        ' removal also gives "", so a last lone aChar is dropped after the loop.
         While Len(aStr2) > 0
             ret = aStr2
             aStr2 = RemoveChar(ret, aChar)
         End While
+        If ret = aChar Then ret = ""
         RemoveChars = ret
     End Function
 
