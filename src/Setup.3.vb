@@ -108,8 +108,9 @@ Partial Public Class Setup
 
                 ' These flags cover this record alone. If it has TIME_OFF, TIME_ON is left out of
                 ' its timestamp; if it has QSO_DATE_OFF, QSO_DATE is.
-                TimeOffFound = InStr(1, fullAdifString.Substring(Position, endrecord - Position), "TIME_OFF", CompareMethod.Text) > 0
-                QSODateOffFound = InStr(1, fullAdifString.Substring(Position, endrecord - Position), "QSO_DATE_OFF", CompareMethod.Text) > 0
+                OneRecord = fullAdifString.Substring(Position, endrecord - Position)
+                TimeOffFound = InStr(1, OneRecord, "TIME_OFF", CompareMethod.Text) > 0
+                QSODateOffFound = InStr(1, OneRecord, "QSO_DATE_OFF", CompareMethod.Text) > 0
 
                 InRec = Position
 
