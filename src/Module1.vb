@@ -37,7 +37,7 @@ Module Module1
     Public Structure SYSTEMTIME
         Public wYear As UInt16
         Public wMonth As UInt16
-        Public mwDayOfWeek As UInt16
+        Public wDayOfWeek As UInt16
         Public wDay As UInt16
         Public wHour As UInt16
         Public wMinute As UInt16
