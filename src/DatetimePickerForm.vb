@@ -56,12 +56,12 @@ Public Class DateTimePickerForm
     End Sub
 
     Private Sub DateTimePickerForm_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        ' Esc (27) closes without updating the result; Enter (13) confirms unless the cancel
-        ' button is active.
-        If Asc(e.KeyChar) = 27 Then
+        ' Esc closes without updating the result; Enter confirms unless the cancel button is
+        ' active.
+        If Asc(e.KeyChar) = Keys.Escape Then
             Me.CancelButton_Click(Me, New System.EventArgs)
         End If
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             If Me.ActiveControl Is Me.CancelButton Then
                 Me.CancelButton_Click(Me, New System.EventArgs)
             Else

@@ -158,7 +158,7 @@ Public Class DigitalProcessing
                     ' the RXWindowBackColor setting, read as an ARGB integer.
                     If removeHighlight Then
                         rtb.SelectionColor = lColor
-                        rtb.SelectionBackColor = System.Drawing.Color.FromArgb(Val(GetSettings("RXWindowBackColor", "-4144960")))
+                        rtb.SelectionBackColor = System.Drawing.Color.FromArgb(Val(GetSettings("RXWindowBackColor", Color.Silver.ToArgb())))
                     Else
                         ' With any other CallTextHighLight value nothing is coloured.
                         Select Case CallTextHighLight
@@ -266,8 +266,7 @@ Public Class DigitalProcessing
 
 
             Hostform.Cursor = System.Windows.Forms.Cursors.Arrow
-            ' 3 is RichTextBoxScrollBars.Both.
-            Hostform.rtfRX(Index).scrollbars = 3
+            Hostform.rtfRX(Index).scrollbars = RichTextBoxScrollBars.Both
             Hostform.rtfRX(Index).wordwrap = True
             Hostform.rtfRX(Index).Selectionbackcolor = RXBackColor
             Hostform.rtfRX(Index).SelectionLength = 1

@@ -26,7 +26,7 @@ Public Class Form1
         ' Colours are kept as ARGB integers.
         MYCallColor = Color.FromArgb(Val(GetSettings("RXWindowMycallColor", Color.Red.ToArgb())))
         CallColor = Color.FromArgb(Val(GetSettings("RXWindowCallColor", Color.Blue.ToArgb())))
-        RXBackColor = Color.FromArgb(Val(GetSettings("RXWindowBackColor", "-4144960")))
+        RXBackColor = Color.FromArgb(Val(GetSettings("RXWindowBackColor", Color.Silver.ToArgb())))
         DupeType = Val(GetSettings("DupeType", "1"))
         rtfRX(0).BackColor = RXBackColor
 
