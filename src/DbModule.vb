@@ -150,8 +150,7 @@ Module DbModule
     ''' </summary>
     Private Sub LoadCtyPrefix(TextLine As String, FileNumber As Integer)
         Dim Arr(), ArrA() As String
-        Dim NewPfx, TmpStr, Line2, CtyPfx As String
-        Dim CqZone, IaruZone As Integer
+        Dim NewPfx, TmpStr, Line2 As String
         Dim Cmd As String = ""
 
         ' The line must contain ":"; without it Arr(1) does not exist and the exception ends the
@@ -205,10 +204,9 @@ Module DbModule
 
     Public Sub LoadPrefixes(TextLine As String, CurrentPrefix As String)
 
-        Dim CurrPrefix, TmpLine As String
+        Dim TmpLine As String
         Dim Cmd As String = ""
         Dim CsForPfx As String = ""
-        Dim tmppostion As Integer
         Dim ErrString As String = ""
         Try
 
@@ -235,10 +233,10 @@ Module DbModule
                 ' sees it.
                 If Left(CurrentPrefix, 1) = "*" Then
                     Cmd = Cmd + "'" + Mid(CurrentPrefix, 2) + "', "
-                    Cmd = Cmd + CStr(1) + ", "
+                    Cmd = Cmd + "1, "
                 Else
                     Cmd = Cmd + "'" + CurrentPrefix + "', "
-                    Cmd = Cmd + CStr(0) + ", "
+                    Cmd = Cmd + "0, "
                 End If
                 CsForPfx = Trim(FirstToken(TmpLine, ","))
                 If InStr(CsForPfx, "[") > 0 Then
@@ -262,9 +260,9 @@ Module DbModule
                 ' A "=" still present after NormalizeCall marks a full callsign. IsCall is then 1
                 ' and the "=" is removed, so "=W1AW" is stored as W1AW.
                 If InStr(CsForPfx, "=") > 0 Then
-                    Cmd = Cmd + CStr(1) + ")"
+                    Cmd = Cmd + "1)"
                 Else
-                    Cmd = Cmd + CStr(0) + ")"
+                    Cmd = Cmd + "0)"
                 End If
                 command.CommandText = Cmd
                 command.ExecuteNonQuery()
@@ -285,7 +283,7 @@ Module DbModule
     ''' prefix.
     ''' </summary>
     Friend Function LoadCountry(TextLine As String) As String
-        Dim Pfx, WrkLine, Name, CQZone, IARUZone, Continent, Latitude, Longitude, TZ As String
+        Dim WrkLine, Name, CQZone, IARUZone, Continent, Latitude, Longitude, TZ As String
         Dim CurrentPrefix As String = ""
         Dim cmd As String = ""
         Dim ErrString As String = ""
@@ -314,10 +312,10 @@ Module DbModule
             cmd = "Replace into DXCC (MasterPrefix, IsStarred, Name, CQZone, IARUZone, Continent, Latitude, Longitude, GMTCorrection) Values ("
             If Mid(CurrentPrefix, 1, 1) = "*" Then
                 cmd = cmd + "'" + Mid(CurrentPrefix, 2) + "', "
-                cmd = cmd + CStr(1) + ", "
+                cmd = cmd + "1, "
             Else
                 cmd = cmd + "'" + CurrentPrefix + "', "
-                cmd = cmd + CStr(0) + ", "
+                cmd = cmd + "0, "
             End If
             LoadCountry = CurrentPrefix
             cmd = cmd + "'" + Name + "', "
@@ -326,9 +324,9 @@ Module DbModule
             cmd = cmd + CStr(Val(CQZone)) + ", "
             cmd = cmd + CStr(Val(IARUZone)) + ", "
             cmd = cmd + "'" + Continent + "', "
-            cmd = cmd + uNum(CDbl(Val(Latitude))) + ", "
-            cmd = cmd + uNum(CDbl(Val(Longitude))) + ", "
-            cmd = cmd + uNum(CDbl(Val(TZ))) + ")"
+            cmd = cmd + uNum(Val(Latitude)) + ", "
+            cmd = cmd + uNum(Val(Longitude)) + ", "
+            cmd = cmd + uNum(Val(TZ)) + ")"
             command.CommandText = cmd
             command.ExecuteNonQuery()
         Catch ex As Exception
@@ -455,11 +453,6 @@ Module DbModule
 
             Dim cqValue As New Nullable(Of Short)
             Dim iaruValue As New Nullable(Of Short)
-            Dim Namevalue As String
-            Dim ContValue As String = Nothing
-            Dim GMTValue As Double
-            Dim LatValue As Double
-            Dim LongValue As Double
 
             Using dataReader
                 dataReader = command.ExecuteReader
@@ -478,18 +471,11 @@ Module DbModule
                         iaruValue = DirectCast(dataReader("IARUZone"), Short?)
                     End If
                     Country.IARUZone = iaruValue
-                    Namevalue = CStr(dataReader("Name"))
-                    Country.Name = Namevalue
-
-                    ContValue = Nothing
-                    ContValue = CStr(dataReader("Continent"))
-                    Country.Continent = ContValue
-                    LatValue = CDbl(dataReader("Latitude"))
-                    Country.Latitude = LatValue
-                    LongValue = CDbl(dataReader("Longitude"))
-                    Country.Longitude = LongValue
-                    GMTValue = CDbl(dataReader("GMTCorrection"))
-                    Country.GMTCorrection = GMTValue
+                    Country.Name = CStr(dataReader("Name"))
+                    Country.Continent = CStr(dataReader("Continent"))
+                    Country.Latitude = CDbl(dataReader("Latitude"))
+                    Country.Longitude = CDbl(dataReader("Longitude"))
+                    Country.GMTCorrection = CDbl(dataReader("GMTCorrection"))
                 End While
 
             End Using

@@ -89,7 +89,6 @@ Public Class DigitalProcessing
     End Sub
 
     Private Sub callbuffer(ByVal sMsg As String, ByVal Index As Integer)
-        Dim sData(24) As String
         Try
             'check for backspace or delete
             'if it is then erase the last character from the buffer
@@ -130,8 +129,6 @@ Public Class DigitalProcessing
         Dim cs As String
         Dim Start As Integer
         Dim FindString_Len As Integer
-        Dim length As Long
-        Dim start3 As Long
         'current string, current selection start, and length of text selection
         cs = rtb.Text
         Dim cstart As Long
@@ -144,8 +141,6 @@ Public Class DigitalProcessing
         ' RichTextBoxFinds.None ignores case and also matches inside longer words.
         Start = rtb.Find(sFindString, cs.Length - Mini(cs.Length, slength), RichTextBoxFinds.None)
         If Start > -1 Then
-            Dim gray As System.Drawing.Color
-            gray = ColorTranslator.FromWin32(Val(&H1FCE9))
             DoWhileSuspendLayout(rtb, Sub()
                 'if something is found, change color
                 'f the return value is -1 then weve searched the entire string so exit
@@ -200,7 +195,6 @@ Public Class DigitalProcessing
     Public Sub PrintToRxWindow(ByVal sMsg As String, ByVal Index As Integer)
 
         Dim w As Long
-        Dim tlen As RichTextBox
         Try
             'remove any random control codes that may jam things
             sMsg = Replace(sMsg, Chr(129), "")
@@ -211,7 +205,6 @@ Public Class DigitalProcessing
             If sMsg = Chr(8) Then
                 'trim the last character from receive window
                 'If the chars received is the backspace, then trim the last character from the screen buffer
-                tlen = Hostform.rtfRX(Index)
                 ' Backspace removes the last character only while the window holds more than 2
                 ' characters; ReadOnly is lifted just for the deletion so the operator still
                 ' cannot type there.
@@ -407,14 +400,7 @@ Public Class DigitalProcessing
         'then it pulls these words off the buffer and prints all the callsigns it finds
         'in genetal speed this routine up as it is called for each char and that will suck up 
         'cpu cycles crap out on phones
-        Dim eState As Integer ' error status indicator
-        Dim szBuff As String 'singlebuffer
-        Dim strBuff As String 'temp string for concatinating strings
-        Dim bytData As String 'data buffer
-        Dim i As Integer         'loop counters
-        Dim lngPos As Integer    'loop counters
         Dim ctext As String
-        Dim normality As String
         Try
             ' While paused, incoming text is kept in pausestring and nothing is printed; it is
             ' replayed ahead of the first message that arrives after the pause ends.

@@ -172,17 +172,12 @@ Module Module1
         End If
     End Sub
     Public Sub SaveSettings(ByRef key As String, ByRef Setting As String)
-        Dim iniPath As String
-
-        iniPath = iniFileName
-        writeIni(iniPath, "Settings", key, Setting)
+        writeIni(iniFileName, "Settings", key, Setting)
     End Sub
 
     Public Function GetSettings(ByRef key As String, ByRef defaultsetting As String) As String
         Dim Settings As String
-        Dim iniPath As String
-        iniPath = iniFileName
-        Settings = ReadIni(iniPath, "Settings", key, defaultsetting)
+        Settings = ReadIni(iniFileName, "Settings", key, defaultsetting)
         ' A stored empty value is treated like a missing key, so an empty string can never be kept
         ' as a setting.
         If Settings = "" Then Settings = defaultsetting
@@ -191,9 +186,7 @@ Module Module1
 
     Public Sub writeIni(iniFileName As String, Section As String, ParamName As String, ParamVal As String)
         '  writes an entry to an INI file
-        Dim X As Integer
-
-        X = WritePrivateProfileString(Section, ParamName, ParamVal, iniFileName)
+        WritePrivateProfileString(Section, ParamName, ParamVal, iniFileName)
     End Sub
 
     Public Function ReadIni(IniFileName As String, Section As String, ParamName As String, ParamDefault As String) As String
@@ -562,14 +555,13 @@ L0:
         GetSystemTime(oSystemTime)
 
         ' Milliseconds are dropped. The value is UTC but is tagged DateTimeKind.Unspecified.
-        Dim ret As New DateTime(oSystemTime.wYear,
+        Return New DateTime(oSystemTime.wYear,
                                 oSystemTime.wMonth,
                                 oSystemTime.wDay,
                                 oSystemTime.wHour,
                                 oSystemTime.wMinute,
                                 oSystemTime.wSecond,
                                 DateTimeKind.Unspecified)
-        Return ret
     End Function
 
     Public Function IsArrlSection(Sect As String) As Boolean
@@ -726,12 +718,10 @@ L0:     Return Ret
         'return the substring starting after the last delimited
         'word is the line, or return the line if there are no delimiters
         Dim lineStr As String
-        Dim delim As String
         Dim alltokens As String
 
-        delim = delimiter
         lineStr = Trim(aString)
-        alltokens = AllButLastToken(aString, delim)
+        alltokens = AllButLastToken(aString, delimiter)
         If Len(alltokens) > 0 Then
             ' alltokens ends with the last delimiter, so Mid starts just after it. "CQ DE W1AW"
             ' gives alltokens "CQ DE " of length 6 and the result "W1AW".
@@ -744,18 +734,16 @@ L0:     Return Ret
         'return all but the portion of the string following the 
         'last delimiter
 
-        Dim delim As String
         Dim lineStr As String
         Dim lineLength, i As Integer
         Dim ret As String
-        delim = delimiter
         lineStr = Trim(aString)
         lineLength = Len(lineStr)
         ret = ""
         ' The scan stops at position 2, so a delimiter in position 1 is never matched. The
         ' returned text includes the delimiter.
         For i = lineLength To 2 Step -1
-            If Mid(lineStr, i, 1) = delim Then
+            If Mid(lineStr, i, 1) = delimiter Then
                 ret = Mid(lineStr, 1, i)
                 Exit For
             End If
@@ -767,17 +755,15 @@ L0:     Return Ret
         'return all but the portion of the string through the 
         'first delimiter
 
-        Dim delim As String
         Dim lineStr As String
         Dim lineLength, i As Integer
         Dim ret As String
-        delim = delimiter
         lineStr = Trim(aString)
         lineLength = Len(lineStr)
         ret = ""
         ' Returns "" when there is no delimiter.
         For i = 1 To lineLength
-            If Mid(lineStr, i, 1) = delim Then
+            If Mid(lineStr, i, 1) = delimiter Then
                 ret = Mid(lineStr, i + 1)
                 Exit For
             End If
@@ -800,7 +786,6 @@ L0:     Return Ret
     Public Function ChooseFilteredFile(str As String, Optional FileName As String = "", Optional IsSaveNotUsed As Boolean = False, Optional InitialDir As String = "", Optional TitleStr As String = "Choose a File", Optional CheckFile As Boolean = False, Optional CheckFileOverWrite As Boolean = False, Optional AllowMultipleFiles As Boolean = False) As String
         Dim Retfilename As String
         Dim numfilenames As Integer
-        Dim anssr As String = ""
         Dim fn() As String = Nothing
         Dim fd As FileDialog
         Dim MsgBoxRes As String = ""
@@ -833,8 +818,7 @@ L0:     Return Ret
 
             ' A cancelled dialog leaves fn as Nothing and returns "".
             If IsNothing(fn) Then
-                Retfilename = ""
-                Return Retfilename
+                Return ""
             End If
 
             Retfilename = ""
@@ -851,14 +835,12 @@ L0:     Return Ret
                 Next
             Else
                 If Len(fn(0)) = 0 Then
-                    Retfilename = ""
-                    Return Retfilename
+                    Return ""
                 End If
                 If CheckFileOverWrite And System.IO.File.Exists(fn(0)) Then
                     MsgBoxRes = MsgBox(fn(0) + " already exists." + vbCr + vbCr + "Overwrite File?", vbYesNo + vbDefaultButton2)
                     If MsgBoxRes <> vbYes Then
-                        Retfilename = ""
-                        Return Retfilename
+                        Return ""
                     End If
                 End If
                 Retfilename = fn(0)
@@ -921,7 +903,6 @@ L0:     Return Ret
         uNum = Replace(Format(X, "0.00"), ",", ".")
     End Function
     Public Function WpxPrefixFromCall(szCall As String) As String
-        Dim szRet As String
         Dim HomePrefix As String
         Dim szQsoPrefix As String
         Dim ip As Long
@@ -931,7 +912,6 @@ L0:     Return Ret
         szQsoPrefix = ""
         szTestAppendage = ""
 
-        szRet = ""
         HomePrefix = ""
 
         szCall = UCase(szCall)

@@ -15,37 +15,9 @@ Partial Public Class Setup
     ''' </summary>
     Public Sub ProcessADIFString(ByVal fullAdifString As String)
 
-        Dim ADIFTag As String = ""
-        Dim ADIFDataSegment As String = ""
-
-        Dim tagLength As String = ""
-        Dim tagData As String
-
-        Dim PreviousTag As String = ""
-        Dim SaveEditedField As Boolean = False
-
-        Dim AdifString As String = ""
-        Dim NoOfQso As Integer = 0
-        Dim SinceEpoch As TimeSpan
-
-        Dim strTagData As String() = {}
-        Dim strTagParts As String() = {}
-
-        Dim tagValue As String = ""
-
-        Dim adifLength As Integer = 0
-
         Dim endrecord As Integer = 0
 
-        Dim Record As String()
         Dim OneRecord As String = ""
-
-        AdifString = ""
-
-
-        Dim CoLen = 0
-
-        Dim Iqs As Integer = 0
 
         Dim PrevAdifData As String = ""
 
@@ -77,14 +49,10 @@ Partial Public Class Setup
             Dim GetOutRec As Integer
             Dim InDataPos As Integer
             Dim DataLenends As Integer
-            Dim OneRec As String
-
-
-            OneRec = fullAdifString
 
             ' Counts only the spans that run from a <CALL tag to <EOR>, across line breaks. The count
             ' is used just to size the progress bar.
-            Dim ro As MatchCollection = Regex.Matches(OneRec, "(?=<CALL).+?(<EOR>)", (RegexOptions.IgnoreCase Or RegexOptions.Singleline))
+            Dim ro As MatchCollection = Regex.Matches(fullAdifString, "(?=<CALL).+?(<EOR>)", (RegexOptions.IgnoreCase Or RegexOptions.Singleline))
             QsoCount = ro.Count
             ProgressBar1.Minimum = 0
             ' CurrentQso starts at 1 and rises once per <EOR>, so the +2 keeps Value within range.
@@ -137,7 +105,7 @@ Partial Public Class Setup
                     End If
                     ' A tag has the form NAME:LENGTH, optionally followed by :TYPE, and the type
                     ' is ignored. A tag with no colon throws here, which the outer handler logs.
-                    Dim ADIfParts As String() = ADIFAttrib.Split(CChar(":"))
+                    Dim ADIfParts As String() = ADIFAttrib.Split(":"c)
                     Dim AdifTagName As String = ADIfParts(0).ToUpperInvariant()
                     Dim AdifTagWidth As String = ADIfParts(1)
 
@@ -193,32 +161,9 @@ Partial Public Class Setup
     ''' </summary>
     Public Function AddADIFtoLog(ByVal ADIFTag As String, ByVal ADIFData As String) As String
 
-        Dim ADIFDataSegment As String = ""
-        Dim DecDataSegments As String = ""
-        Dim Byt1 As Byte
-        Dim Byt2 As Byte
-        Dim Byt3 As Byte
-        Dim Byt4 As Byte
-        Dim Antennae = 0
-        Dim CmdLen As Integer = 0
-        Dim CmdCode As Integer
-        Dim CanTRX As Integer = 0
-        Dim NoOfRows As Integer = 0
-        Dim HasSpots As Integer = 0
-        Dim NoOfQSO As Integer = 0
-        Dim CurrentNoOfQso As Integer = 0
-        Dim BasFrq As New Long
-        Dim ModeFrq As New Long
-        Dim Frequency As New Long
-        Dim Band As String = ""
-        Dim Iq As Integer = 0
-        Dim TimeString As String = ""
         Dim tempTimeOff As TimeSpan
         Dim tempTimeOn As TimeSpan
-        Dim TenMinuteIncrement As Integer = 0
         Dim ADIFDataIn As String
-        Dim TimeinMins As Double = 0.0
-        Dim SqlString As String = ""
         Dim PreviousTag As String
 
 
