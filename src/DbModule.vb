@@ -685,7 +685,7 @@ Module DbModule
         End Try
     End Function
 
-    Public Function IsNewCountryMode(MP As String, Moder As String) As Boolean
+    Public Function IsNewCountryMode(MP As String, modeStr As String) As Boolean
         Dim tablerow As SQLiteDataReader = Nothing
         Dim cmd As String = ""
 
@@ -695,7 +695,7 @@ Module DbModule
             command.CommandText = cmd
             command.Parameters.Clear()
             command.Parameters.AddWithValue("@CountryPrefix", MP)
-            command.Parameters.AddWithValue("@Mode", Moder)
+            command.Parameters.AddWithValue("@Mode", modeStr)
             tablerow = command.ExecuteReader()
 
             While tablerow.Read()
